@@ -1,0 +1,199 @@
+Public Class frmImportCSV
+    Dim andColSeriCount As Long             'Gelen Color Series Sayisi için
+    Dim andColSeriID(1) As Long             'Gelen Color Series ID
+    Dim andCOlSeriName(1) As String         'Gelen Color Series Isim için
+
+    Dim impID(1) As Long
+    Dim impKartelaID(1) As Long
+    Dim impKartelaAdi(1) As String
+    Dim impRenkNo(1) As String
+    Dim impBazAdi(1) As String
+    Dim impDate(1) As Date
+    Dim impCompKod(10, 1) As String
+    Dim impCompAd(10, 1) As String
+    Dim impTransBazKod(1) As String
+    Dim impTransBazAd(1) As String
+    Dim impYuzde(10, 1) As Single
+    Dim impTransYuzde(1) As Single
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler cmdSelect.Click, AddressOf cmdSelect_Click
+    End Sub
+
+    Private Sub frmImportCSV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Cursor = Cursors.WaitCursor
+
+        Me.Text = lang(112)
+        GroupBox1.Text = lang(113)
+        cmdSelect.Text = lang(114)
+        GroupBox2.Text = lang(115)
+        Label1.Text = lang(76) & " :"
+        Label2.Text = lang(77) & " :"
+        cmdImport.Text = lang(116)
+        GroupBox3.Text = lang(117)
+
+        colColorSerie.Caption = lang(81)
+        colColorNo.Caption = lang(75)
+        colSaveDate.Caption = lang(82)
+        colBaseName.Caption = lang(76)
+
+        LoadColorSeriesToArray(andColSeriCount, andColSeriID, andCOlSeriName)
+        AddBasesToCombo(cmbBase)
+        If cmbBase.Properties.Items.Count > 0 Then
+            ' Setting the index raises cmbBase_SelectedIndexChanged, which fills the series combo
+            ' for that base.
+            cmbBase.SelectedIndex = 0
+        End If
+        ' Runs the empty-file check once so the import groups start disabled until a file is
+        ' chosen.
+        lblFileName_TextChanged(sender, e)
+
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub lblFileName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFileName.TextChanged
+        If Len(Trim(lblFileName.Text)) = 0 Then
+            dsFormulas.Rows.Clear()
+            My.Application.DoEvents()
+            GroupBox2.Enabled = False
+            GroupBox3.Enabled = False
+        Else
+            GroupBox2.Enabled = True
+            GroupBox3.Enabled = True
+        End If
+    End Sub
+
+    Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
+        Dim indMsg As Object = MsgBox(lang(122) & vbCrLf & vbCrLf & lang(123) & vbCrLf & lang(124), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "RennonoMatcher")
+        If indMsg = MsgBoxResult.No Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        prgCSV.Position = 0
+        prgCSV.Visible = True
+        My.Application.DoEvents()
+
+        ' Each row is visited in three passes, so progress runs over rows × 3. With 4 rows
+        ' indCount is 12 and the first pass ends near 33%.
+        Dim indCount As Long = dsFormulas.Rows.Count * 3
+        Dim indDone As Long = 0
+
+        ' Both combos must have a selection here, because the item lookup uses SelectedIndex
+        ' directly.
+        Dim andBaseID As Long = CType(cmbBase.Properties.Items(cmbBase.SelectedIndex).Value, Long)
+        Dim andColSeriID As Long = CType(cmbSerie.Properties.Items(cmbSerie.SelectedIndex).Value, Long)
+        Dim indFormID As Long
+        Dim indSelected As Boolean
+
+        For Each dr As System.Data.DataRow In dsFormulas.Rows
+            indDone = indDone + 1
+            indSelected = CType(dr.Item(6).ToString, Boolean)
+
+            If indSelected = True Then
+                ' The first pass only looks up existing recipes. A positive ID is written into
+                ' RecipeID so the second pass updates instead of inserting.
+                indFormID = IsFormulaSaved(Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, 0)
+                If indFormID > 0 Then
+                    dr.BeginEdit()
+                    dr.Item(0) = indFormID
+                    dr.EndEdit()
+                End If
+            End If
+
+            prgCSV.Position = (indDone / indCount) * 100
+            ' DoEvents keeps the progress bar painting, since the import runs on the UI thread.
+            My.Application.DoEvents()
+        Next
+
+        dsFormulas.AcceptChanges()
+        For Each dr As System.Data.DataRow In dsFormulas.Rows
+            indDone = indDone + 1
+            indSelected = CType(dr.Item(6).ToString, Boolean)
+
+            If indSelected = True Then          'Selected Row
+                If CType(dr.Item(0).ToString, Long) > 0 Then
+                    ' Old details are removed first so the third pass writes a fresh set instead
+                    ' of adding to the existing one.
+                    DeleteRecipeDetails(CType(dr.Item(0).ToString, Long))
+                    UpdateFormulaMain(CType(dr.Item(0).ToString, Long), Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, CType(dr.Item(4).ToString, Date))
+                Else
+                    indFormID = LoadNewFormulaID()
+                    InsertFormulaMain(indFormID, Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, CType(dr.Item(4).ToString, Date))
+                    dr.BeginEdit()
+                    ' The new ID is stored back on the row because the third pass reads it to
+                    ' attach the details.
+                    dr.Item(0) = indFormID
+                    dr.EndEdit()
+                End If
+            End If
+
+            prgCSV.Position = (indDone / indCount) * 100
+            My.Application.DoEvents()
+        Next
+
+        dsFormulas.AcceptChanges()
+        Dim indI As Object = 0
+        Dim indCompID As Long = 0
+        Dim indCompNo As Long = 0
+        Dim indFDetID As Long = 0
+        For Each dr As System.Data.DataRow In dsFormulas.Rows
+            indDone = indDone + 1
+            indSelected = CType(dr.Item(6).ToString, Boolean)
+
+            If indSelected = True Then          'Selected Row
+                For indI = 1 To 10
+                    indCompNo = CType(dr.Item(5).ToString, Long)
+                    ' impYuzde and impCompKod are indexed by component slot 1 to 10 and by the
+                    ' row's OrderID. Only slots with a percentage above zero become detail rows.
+                    If impYuzde(indI, indCompNo) > 0 Then
+
+                        ' A component code not yet in the database is created before its detail
+                        ' row is inserted.
+                        indCompID = IsComponentCodeSaved(Trim(impCompKod(indI, indCompNo)), 0)
+                        If indCompID = 0 Then
+                            indCompID = LoadNewComponentID()
+                            InsertComponent(indCompID, Trim(impCompKod(indI, indCompNo)), Trim(impCompAd(indI, indCompNo)), "1")
+                        End If
+                        indFDetID = LoadNewFormulaDetID()
+                        InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, impYuzde(indI, indCompNo))
+
+                    End If
+                Next
+
+                ' impTransYuzde holds one extra component per row, added after the ten slots when
+                ' its percentage is above zero.
+                If impTransYuzde(indCompNo) > 0 Then
+                    indCompID = IsComponentCodeSaved(Trim(impTransBazKod(indCompNo)), 0)
+                    If indCompID = 0 Then
+                        indCompID = LoadNewComponentID()
+                        InsertComponent(indCompID, Trim(impTransBazKod(indCompNo)), Trim(impTransBazAd(indCompNo)), "1")
+                    End If
+                    indFDetID = LoadNewFormulaDetID()
+                    InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, impTransYuzde(indCompNo))
+                End If
+            End If
+
+            prgCSV.Position = (indDone / indCount) * 100
+            My.Application.DoEvents()
+        Next
+
+        prgCSV.Visible = False
+        prgCSV.Position = 0
+        ' Clearing the label fires lblFileName_TextChanged, which empties the grid and disables
+        ' the import groups.
+        lblFileName.Text = ""
+        Me.Cursor = Cursors.Default
+        MsgBox(lang(125), MsgBoxStyle.Information, "RennonoMatcher")
+    End Sub
+
+    Private Sub cmbBase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBase.SelectedIndexChanged
+        Dim andBaseID As Long
+        If cmbBase.Properties.Items.Count > 0 Then
+            andBaseID = CType(cmbBase.Properties.Items(cmbBase.SelectedIndex).Value, Long)
+            AddRelatedSeriesToCombo(cmbSerie, andBaseID)
+            If cmbSerie.Properties.Items.Count > 0 Then
+                cmbSerie.SelectedIndex = 0
+            End If
+        End If
+    End Sub
+End Class
