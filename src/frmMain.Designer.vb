@@ -272,7 +272,7 @@ Partial Class frmMain
         Me.cmdDatabase.Text = "&Database"
         Me.cmdDatabase.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdDatabase.UseVisualStyleBackColor = False
-        Me.cmdDatabase.Visible = False
+        Me.cmdDatabase.Visible = True
         '
         'cmdSearch
         '
@@ -291,7 +291,7 @@ Partial Class frmMain
         Me.cmdSearch.Text = "S&how Formula"
         Me.cmdSearch.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdSearch.UseVisualStyleBackColor = False
-        Me.cmdSearch.Visible = False
+        Me.cmdSearch.Visible = True
         '
         'cmdRecipes
         '
@@ -310,7 +310,7 @@ Partial Class frmMain
         Me.cmdRecipes.Text = "Fo&rmulas"
         Me.cmdRecipes.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdRecipes.UseVisualStyleBackColor = False
-        Me.cmdRecipes.Visible = False
+        Me.cmdRecipes.Visible = True
         '
         'cmdComponents
         '
@@ -329,7 +329,7 @@ Partial Class frmMain
         Me.cmdComponents.Text = "&Components"
         Me.cmdComponents.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdComponents.UseVisualStyleBackColor = False
-        Me.cmdComponents.Visible = False
+        Me.cmdComponents.Visible = True
         '
         'cmdColorSeriesMain
         '
@@ -348,7 +348,7 @@ Partial Class frmMain
         Me.cmdColorSeriesMain.Text = "Color Gro&ups"
         Me.cmdColorSeriesMain.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdColorSeriesMain.UseVisualStyleBackColor = False
-        Me.cmdColorSeriesMain.Visible = False
+        Me.cmdColorSeriesMain.Visible = True
         '
         'cmdSeriesMain
         '
@@ -367,7 +367,7 @@ Partial Class frmMain
         Me.cmdSeriesMain.Text = "&Series"
         Me.cmdSeriesMain.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdSeriesMain.UseVisualStyleBackColor = False
-        Me.cmdSeriesMain.Visible = False
+        Me.cmdSeriesMain.Visible = True
         '
         'cmdBasesMain
         '
@@ -386,7 +386,7 @@ Partial Class frmMain
         Me.cmdBasesMain.Text = "&Bases"
         Me.cmdBasesMain.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdBasesMain.UseVisualStyleBackColor = False
-        Me.cmdBasesMain.Visible = False
+        Me.cmdBasesMain.Visible = True
         '
         'cmdAbout
         '

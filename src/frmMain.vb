@@ -279,9 +279,9 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmBases()
-            ' Setting MdiParent first makes the form non-top-level, which anaEkran.Controls.Add
+            ' TopLevel = False first makes the form a child control, which anaEkran.Controls.Add
             ' requires. The form then sits inside the panel instead of floating.
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             objFrm.txtBaseName.Focus()
@@ -322,7 +322,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmBases()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 objFrm.txtBaseName.Focus()
@@ -360,7 +360,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmSeries()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             objFrm.txtBaseName.Focus()
@@ -392,7 +392,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmSeries()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 objFrm.txtBaseName.Focus()
@@ -416,7 +416,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmColorSeries()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             objFrm.txtBaseName.Focus()
@@ -448,7 +448,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmColorSeries()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 objFrm.txtBaseName.Focus()
@@ -472,7 +472,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmComponents()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             objFrm.txtCode.Focus()
@@ -504,7 +504,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmComponents()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 objFrm.txtCode.Focus()
@@ -527,7 +527,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmRecipes()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             acikFormSayisi = acikFormSayisi + 1
@@ -597,7 +597,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmRecipes()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 acikFormSayisi = acikFormSayisi + 1
@@ -620,7 +620,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmShowFormula()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             objFrm.cmbBase.Focus()
@@ -652,7 +652,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmShowFormula()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 objFrm.cmbBase.Focus()
@@ -690,7 +690,7 @@ Public Class frmMain
 
         If acikFormSayisi = 0 Then
             objFrm = New frmDatabase()
-            objFrm.MdiParent = Me
+            objFrm.TopLevel = False
             objFrm.Show()
             anaEkran.Controls.Add(objFrm)
             acikFormSayisi = acikFormSayisi + 1
@@ -721,7 +721,7 @@ Public Class frmMain
             Next
             If formFound = False Then
                 objFrm = New frmDatabase()
-                objFrm.MdiParent = Me
+                objFrm.TopLevel = False
                 objFrm.Show()
                 anaEkran.Controls.Add(objFrm)
                 acikFormSayisi = acikFormSayisi + 1
