@@ -160,7 +160,7 @@ Public Class frmComponents
             MsgBox(lang(62), MsgBoxStyle.Critical, "RennonoMatcher")
             Exit Sub
         End If
-        If ChangeCommaToSystem(Trim(txtBaseName.Text)) = 0 Then
+        If ChangeCommaToSystem(Trim(txtDensity.Text)) = 0 Then
             MsgBox(lang(63), MsgBoxStyle.Critical, "RennonoMatcher")
             Exit Sub
         End If

@@ -155,7 +155,8 @@ Public Class frmImportCSV
                             InsertComponent(indCompID, Trim(impCompKod(indI, indCompNo)), Trim(impCompAd(indI, indCompNo)), "1")
                         End If
                         indFDetID = LoadNewFormulaDetID()
-                        InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, impYuzde(indI, indCompNo))
+                        ' ChangeComma gives Val a "." decimal point, as frmRecipes does.
+                        InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, ChangeComma(impYuzde(indI, indCompNo)))
 
                     End If
                 Next
@@ -169,7 +170,7 @@ Public Class frmImportCSV
                         InsertComponent(indCompID, Trim(impTransBazKod(indCompNo)), Trim(impTransBazAd(indCompNo)), "1")
                     End If
                     indFDetID = LoadNewFormulaDetID()
-                    InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, impTransYuzde(indCompNo))
+                    InsertFormulaDetail(indFDetID, CType(dr.Item(0).ToString, Long), indCompID, ChangeComma(impTransYuzde(indCompNo)))
                 End If
             End If
 
@@ -185,6 +186,99 @@ Public Class frmImportCSV
         Me.Cursor = Cursors.Default
         MsgBox(lang(125), MsgBoxStyle.Information, "RennonoMatcher")
     End Sub
+
+    ''' <summary>
+    ''' Wired in New. Lists the formulas of the chosen file; a file that does not fit the format, or
+    ''' holds no formula, leaves the list empty with a message.
+    ''' </summary>
+    Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlgOpen As New OpenFileDialog
+        Dim indRead As Boolean
+        dlgOpen.Title = lang(118)
+        dlgOpen.Filter = lang(119)
+        If dlgOpen.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        ' Cleared first, so nothing of an earlier file stays listed when this one fails.
+        lblFileName.Text = ""
+        indRead = ReadCsvFile(dlgOpen.FileName)
+        Me.Cursor = Cursors.Default
+        If Not indRead Then
+            MsgBox(ChangeString(lang(120), "@", dlgOpen.FileName), MsgBoxStyle.Critical, "RennonoMatcher")
+        ElseIf dsFormulas.Rows.Count = 0 Then
+            MsgBox(lang(121), MsgBoxStyle.Information, "RennonoMatcher")
+        Else
+            ' A file name enables the import groups through lblFileName_TextChanged.
+            lblFileName.Text = dlgOpen.FileName
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads a CSV file into dsFormulas and the imp arrays: one line a formula, 39 fields separated
+    ''' by ";" in the order the arrays are declared (ID; group ID; group name; colour number; base
+    ''' name; date; codes 1 to 10; names 1 to 10; extra code; extra name; percents 1 to 10; extra
+    ''' percent). A row's OrderID is its slot in the arrays, from 1, and its ColSeriID the local group
+    ''' of that name, or 0. Returns False, with the list empty, when a line does not fit.
+    ''' </summary>
+    Friend Function ReadCsvFile(ByVal strFile As String) As Boolean
+        Dim indCount As Long = 0
+        Dim indI As Integer
+        Dim indGroupID As Long
+        Dim strFields() As String
+
+        dsFormulas.Rows.Clear()
+        Try
+            For Each strLine As String In System.IO.File.ReadAllLines(strFile)
+                ' Blank lines, such as one at the end of the file, are skipped.
+                If Len(Trim(strLine)) = 0 Then Continue For
+                strFields = Split(strLine, ";")
+                If UBound(strFields) <> 38 Then
+                    dsFormulas.Rows.Clear()
+                    Return False
+                End If
+
+                indCount = indCount + 1
+                ReDim Preserve impID(indCount)
+                ReDim Preserve impKartelaID(indCount)
+                ReDim Preserve impKartelaAdi(indCount)
+                ReDim Preserve impRenkNo(indCount)
+                ReDim Preserve impBazAdi(indCount)
+                ReDim Preserve impDate(indCount)
+                ReDim Preserve impCompKod(10, indCount)
+                ReDim Preserve impCompAd(10, indCount)
+                ReDim Preserve impTransBazKod(indCount)
+                ReDim Preserve impTransBazAd(indCount)
+                ReDim Preserve impYuzde(10, indCount)
+                ReDim Preserve impTransYuzde(indCount)
+
+                impID(indCount) = CLng(strFields(0))
+                impKartelaID(indCount) = CLng(strFields(1))
+                impKartelaAdi(indCount) = Trim(strFields(2))
+                impRenkNo(indCount) = Trim(strFields(3))
+                impBazAdi(indCount) = Trim(strFields(4))
+                impDate(indCount) = CDate(Trim(strFields(5)))
+                For indI = 1 To 10
+                    impCompKod(indI, indCount) = Trim(strFields(5 + indI))
+                    impCompAd(indI, indCount) = Trim(strFields(15 + indI))
+                    ' An empty percent becomes 0, so that slot is left out of the import.
+                    impYuzde(indI, indCount) = CSng(ChangeCommaToSystem(Trim(strFields(27 + indI))))
+                Next
+                impTransBazKod(indCount) = Trim(strFields(26))
+                impTransBazAd(indCount) = Trim(strFields(27))
+                impTransYuzde(indCount) = CSng(ChangeCommaToSystem(Trim(strFields(38))))
+
+                indGroupID = 0
+                For indI = 1 To andColSeriCount
+                    If andCOlSeriName(indI) = impKartelaAdi(indCount) Then indGroupID = andColSeriID(indI)
+                Next
+                dsFormulas.Rows.Add(0, impBazAdi(indCount), impKartelaAdi(indCount), impRenkNo(indCount), impDate(indCount), indCount, True, indGroupID)
+            Next
+        Catch Excep As System.Exception
+            dsFormulas.Rows.Clear()
+            Return False
+        End Try
+        Return True
+    End Function
 
     Private Sub cmbBase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBase.SelectedIndexChanged
         Dim andBaseID As Long
