@@ -40,7 +40,7 @@ Namespace My
                         ' A blank logo line gives an empty path rather than the bare application
                         ' folder.
                         If Len(Trim(lineText)) > 0 Then
-                            strLogoFile = My.Application.Info.DirectoryPath & "\" & Trim(lineText)
+                            strLogoFile = System.IO.Path.Combine(My.Application.Info.DirectoryPath, Trim(lineText))
                         Else
                             strLogoFile = ""
                         End If

@@ -118,6 +118,8 @@ Namespace DevExpress.XtraPrinting.Localization
                 Case 38 : Return "Close Preview"
                 Case 88 : Return "Page {0} of {1}"
                 Case 89 : Return "Zoom:"
+                Case 92 : Return "{0} of {1}"
+                Case 112 : Return "No printers installed!"
                 Case 246 : Return "[Page #]"
                 Case 247 : Return "[Page # of Pages #]"
                 Case 248 : Return "[Date Printed]"
