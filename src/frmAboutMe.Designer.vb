@@ -50,7 +50,7 @@ Partial Class frmAboutMe
         Me.TableLayoutPanel1.Controls.Add(Me.lblArgWeb, 1, 6)
         Me.TableLayoutPanel1.Controls.Add(Me.lblTel, 1, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.lblID, 1, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblVersion, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblVersion, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.PictureBox1, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.lblProgramAdi, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.lblLorrovan, 1, 4)
