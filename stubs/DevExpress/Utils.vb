@@ -59,7 +59,6 @@ Namespace DevExpress.Utils
         Public Property UseBackColor As Boolean
         Public Property UseBorderColor As Boolean
         Public Property UseFont As Boolean
-        Public Property UseForeColor As Boolean
         Public Property UseTextOptions As Boolean
     End Class
 
