@@ -82,7 +82,7 @@ Partial Class frmDatabase
         Me.cmdImport.Size = New System.Drawing.Size(218, 23)
         Me.cmdImport.TabIndex = 0
         Me.cmdImport.Tag = "7001"
-        Me.cmdImport.Text = "&Import from CSV"
+        Me.cmdImport.Text = "&Import Formulas from CSV"
         Me.cmdImport.UseVisualStyleBackColor = False
         '
         'cmdClose

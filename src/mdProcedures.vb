@@ -1398,9 +1398,11 @@ Module mdProcedures
 
     End Sub
     ''' <summary>
-    ''' Reloads the group and base lists while keeping the current choices. The selected IDs are
-    ''' read first because reloading clears the items. Each list then defaults to its first entry
-    ''' and returns to the old ID if it still exists. -1 stands for "no previous selection".
+    ''' Reloads the group and base lists while keeping the current group, base and series choices.
+    ''' The selected IDs are read first because reloading clears the items. Each list then defaults
+    ''' to its first entry and returns to the old ID if it still exists. The series is selected
+    ''' again last, because setting the base refills the series list. -1 stands for "no previous
+    ''' selection".
     ''' </summary>
     Public Sub UpdateScreenInfos(ByVal cmbGroup As DevExpress.XtraEditors.ImageComboBoxEdit, ByVal cmbBase As DevExpress.XtraEditors.ImageComboBoxEdit, ByVal cmbSerie As DevExpress.XtraEditors.ImageComboBoxEdit)
 
@@ -1423,6 +1425,12 @@ Module mdProcedures
             lstRowSelected2 = -1
         End If
 
+        If cmbSerie.Properties.Items.Count > 0 Then
+            lstRowSelected3 = CStr(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex).Value.ToString)
+        Else
+            lstRowSelected3 = -1
+        End If
+
         AddColorSeriesToCombo(cmbGroup)
         If cmbGroup.Properties.Items.Count > 0 Then cmbGroup.SelectedIndex = 0
 
@@ -1442,6 +1450,15 @@ Module mdProcedures
             For lstRowCount = 0 To cmbBase.Properties.Items.Count - 1
                 If CLng(cmbBase.Properties.Items.Item(lstRowCount).Value.ToString) = lstRowSelected2 Then
                     cmbBase.SelectedIndex = lstRowCount
+                    Exit For
+                End If
+            Next
+        End If
+
+        If lstRowSelected3 <> -1 Then
+            For lstRowCount = 0 To cmbSerie.Properties.Items.Count - 1
+                If CLng(cmbSerie.Properties.Items.Item(lstRowCount).Value.ToString) = lstRowSelected3 Then
+                    cmbSerie.SelectedIndex = lstRowCount
                     Exit For
                 End If
             Next

@@ -25,6 +25,7 @@ Public Class LanguageTests
         Assert.Equal(2, GetLanguage())
         LoadAll(GetLanguage())
         Assert.Equal("About @", lang(126))
+        Assert.Equal("Color Group", lang(74))
 
         SetLanguage(1)
         Assert.Equal(1, GetLanguage())
