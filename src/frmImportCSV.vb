@@ -65,6 +65,11 @@ Public Class frmImportCSV
     End Sub
 
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
+        ' A base with no series leaves the series combo empty.
+        If cmbBase.SelectedIndex < 0 Or cmbSerie.SelectedIndex < 0 Then
+            MsgBox(lang(20), MsgBoxStyle.Critical, "RennonoMatcher")
+            Exit Sub
+        End If
         Dim indMsg As Object = MsgBox(lang(122) & vbCrLf & vbCrLf & lang(123) & vbCrLf & lang(124), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "RennonoMatcher")
         If indMsg = MsgBoxResult.No Then Exit Sub
 

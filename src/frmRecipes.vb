@@ -248,7 +248,7 @@ Public Class frmRecipes
 
             Cursor = Cursors.Default
 
-            MsgBox(lang(23), MsgBoxStyle.Question + MsgBoxStyle.YesNo, "RennonoMatcher")
+            MsgBox(lang(23), MsgBoxStyle.Critical, "RennonoMatcher")
             Exit Sub
         End If
 
@@ -622,6 +622,7 @@ Public Class frmRecipes
         Dim newSaveDate As Date
         Dim newmsgStr As String
         Dim curformulaID As Long
+        Dim detError As Boolean
 
         ' Trim makes a number made only of spaces count as empty.
         If Len(Trim(txtNo.Text)) = 0 Then
@@ -687,6 +688,7 @@ Public Class frmRecipes
 
             'update the recipe details of the currently returning recipe
             'if any rows are not saved insert them as a new row
+            detError = False
             For Each datarw In dsRecipe.Rows
                 If CLng(datarw(0).ToString) = 0 Then
 
@@ -695,8 +697,8 @@ Public Class frmRecipes
                     InsertFormulaDetail(prDetId, CLng(lblCurID.Text), CLng(datarw(1).ToString), ChangeComma(datarw(4).ToString))
                     ' Writing the new RecDetID back raises dsRecipe_RowChanged, which sets
                     ' lblChanged to Y. That is why the flag is cleared only after this loop. If
-                    ' the insert failed, the row keeps RecDetID 0 and the save goes on. The row is
-                    ' then inserted again on the next save.
+                    ' the insert failed, the row keeps RecDetID 0 and the save stops after the
+                    ' loop, so the row is inserted again on the next save.
                     If Not cmError Then
                         datarw.BeginEdit()
                         datarw(0) = prDetId
@@ -705,9 +707,17 @@ Public Class frmRecipes
                 Else
                     UpdateFormulaDetail(CLng(datarw(0).ToString), CLng(lblCurID.Text), CLng(datarw(1).ToString), ChangeComma(datarw(4).ToString))
                 End If
+                If cmError Then detError = True
             Next
 
             dsRecipe.AcceptChanges()
+
+            ' A row that failed stays in the grid and unsaved, as do the removed rows.
+            If detError Then
+                Cursor = Cursors.Default
+                MsgBox(lang(23), MsgBoxStyle.Critical, "RennonoMatcher")
+                Exit Sub
+            End If
 
             ' Removed rows are deleted only after the inserts and updates, reading slots 1 to
             ' rcpDeletedCount.
@@ -812,27 +822,37 @@ Public Class frmRecipes
 
             'if an error occured then warn the user
             If cmError Then
+                lblCurID.Text = "0"
                 Cursor = Cursors.Default
                 MsgBox(lang(25), MsgBoxStyle.Critical, "RennonoMatcher")
                 Exit Sub
             End If
 
             'save each of the recipe details for the new recipeID
+            detError = False
             For Each datarw In dsRecipe.Rows
                 curformulaID = LoadNewFormulaDetID()
                 cmError = False
                 InsertFormulaDetail(curformulaID, CLng(lblCurID.Text), CLng(datarw(1).ToString), ChangeComma(datarw(4).ToString))
                 ' The write-back sets lblChanged to Y through dsRecipe_RowChanged, so the flag is
-                ' cleared only after the loop. A failed insert leaves RecDetID 0 without stopping
-                ' the save.
+                ' cleared only after the loop. A failed insert leaves RecDetID 0 and stops the save
+                ' after the loop; the formula is saved, so the next save inserts the row.
                 If Not cmError Then
                     datarw.BeginEdit()
                     datarw(0) = curformulaID
                     datarw.EndEdit()
                 End If
+                If cmError Then detError = True
             Next
 
             dsRecipe.AcceptChanges()
+
+            If detError Then
+                cmdSave.Text = lang(19)
+                Cursor = Cursors.Default
+                MsgBox(lang(25), MsgBoxStyle.Critical, "RennonoMatcher")
+                Exit Sub
+            End If
 
             'the changes are saved, reset the update flag
             lblChanged.Text = "N"

@@ -165,7 +165,8 @@ Public Class frmSeries
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        If Len(Trim(txtBaseName.Text)) = 0 Then
+        ' A series needs a name and a base.
+        If Len(Trim(txtBaseName.Text)) = 0 Or cmbBase.SelectedIndex < 0 Then
             MsgBox(lang(20), MsgBoxStyle.Critical, "RennonoMatcher")
             Exit Sub
         End If

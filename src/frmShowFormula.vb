@@ -98,8 +98,9 @@ Partial Public Class frmShowFormula
         End If
 
         ' This needs base, series and group each to have a selected item, because a SelectedIndex
-        ' of -1 cannot index Items.
-        AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
+        ' of -1 cannot index Items; without a series (so also without a base) or a group no number
+        ' is listed.
+        If cmbSerie.SelectedIndex < 0 Or cmbGroup.SelectedIndex < 0 Then cmbNo.Properties.Items.Clear() Else AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
         If cmbNo.Properties.Items.Count > 0 Then
             cmbNo.SelectedIndex = 0
             ' cmdShow is hidden when no formula number exists, so cmdShow_Click only runs with a
@@ -130,7 +131,7 @@ Partial Public Class frmShowFormula
             ' which disables printing.
             dsRecipe.Rows.Clear()
 
-            AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
+            If cmbSerie.SelectedIndex < 0 Or cmbGroup.SelectedIndex < 0 Then cmbNo.Properties.Items.Clear() Else AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
             If cmbNo.Properties.Items.Count > 0 Then
                 cmbNo.SelectedIndex = 0
                 cmdShow.Visible = True
@@ -145,7 +146,7 @@ Partial Public Class frmShowFormula
 
         If frmLoading = False Then
             dsRecipe.Rows.Clear()
-            AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
+            If cmbSerie.SelectedIndex < 0 Or cmbGroup.SelectedIndex < 0 Then cmbNo.Properties.Items.Clear() Else AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
 
             If cmbNo.Properties.Items.Count > 0 Then
                 cmbNo.SelectedIndex = 0
@@ -161,7 +162,7 @@ Partial Public Class frmShowFormula
 
         If frmLoading = False Then
             dsRecipe.Rows.Clear()
-            AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
+            If cmbSerie.SelectedIndex < 0 Or cmbGroup.SelectedIndex < 0 Then cmbNo.Properties.Items.Clear() Else AddRelatedFormulaNoToCombo(cmbNo, CType(CType(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex), ComboBoxItem).Value.ToString, Long), CType(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex), ComboBoxItem).Value.ToString, CType(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex), ComboBoxItem).Value.ToString)
             If cmbNo.Properties.Items.Count > 0 Then
                 cmbNo.SelectedIndex = 0
                 cmdShow.Visible = True

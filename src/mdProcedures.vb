@@ -328,8 +328,17 @@ Module mdProcedures
                 NewRow(0) = Dr("RecID")
                 NewRow(1) = Dr("SeriID")
                 NewRow(2) = Trim(Dr("SeriName"))
-                NewRow(3) = Trim(Dr("BaseName"))
-                NewRow(4) = Dr("BaseID")
+                ' A series whose base was deleted shows an empty base name and base ID 0.
+                If Not (Dr("BaseName") Is System.DBNull.Value) Then
+                    NewRow(3) = Trim(Dr("BaseName"))
+                Else
+                    NewRow(3) = ""
+                End If
+                If Not (Dr("BaseID") Is System.DBNull.Value) Then
+                    NewRow(4) = Dr("BaseID")
+                Else
+                    NewRow(4) = 0
+                End If
                 dsCurrent.Rows.Add(NewRow)
             Loop
         Catch Excep As System.Exception
@@ -1291,6 +1300,7 @@ Module mdProcedures
                 Key = ParentKey.CreateSubKey(SubKey)
             End If
             Key.SetValue(ValueName, Value)
+            Key.Close()
             dbUpdate = "Y"
         Catch e As System.Exception
             dbUpdate = "N"
@@ -1318,6 +1328,7 @@ Module mdProcedures
                 Value = Key.GetValue(ValueName)
                 If (Value Is Nothing) Then Value = "YOK"
                 dbVal = Value
+                Key.Close()
             End If
         Catch e As System.Exception
             dbVal = "ERR"

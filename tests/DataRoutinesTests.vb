@@ -79,6 +79,13 @@ Public Class DataRoutinesTests
         AddRelatedSeriesToCombo(combo, 1)
         Assert.Equal(2, combo.Properties.Items.Count)
 
+        ' Only recipes keep a base from being deleted; its series stays listed, with no base.
+        UpdateSerieName(id, "Matt", 2)
+        DeleteBase(2)
+        Assert.Empty(Answering("OK", Sub() LoadSeriesToGrid(list)))
+        Assert.Equal(New Object() {"", "Base 1"}, Column(list, 3))
+        Assert.Equal(New Object() {0, 1}, Column(list, 4))
+
         DeleteSerie(id)
         LoadSeriesToGrid(list)
         Assert.Equal(1, list.Rows.Count)

@@ -28,4 +28,22 @@ Public Class FormulaViewTests
             End Sub, "DefAmount", "DefUnit")
     End Sub
 
+    <Fact>
+    Public Sub ABaseWithoutSeriesListsNoNumberAtTheStartOrWhenChosen()
+        UseDataCopy()
+        ReDim lang(128)
+        ' Sorts before Base 1, so the view starts with it.
+        InsertBase(2, "Acrylic")
+        InsertFormulaMain(1, "1001", 1, 1, 1, Now)
+        Using view As New frmShowFormula()
+            view.Show()
+            Assert.Equal(0, view.cmbNo.Properties.Items.Count)
+            view.cmbBase.SelectedIndex = 1
+            Assert.Equal("1001", view.cmbNo.Text)
+            view.cmbBase.SelectedIndex = 0
+            Assert.Equal(0, view.cmbNo.Properties.Items.Count)
+            Assert.False(view.cmdShow.Visible)
+        End Using
+    End Sub
+
 End Class

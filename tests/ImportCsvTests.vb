@@ -1,12 +1,14 @@
 Imports System.Collections.Generic
 Imports System.Data
 Imports System.Globalization
+Imports System.Linq
 Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
 ''' The import from CSV (frmImportCSV): reading a file into the listed rows and the arrays the
-''' import reads, on a fresh data copy (one base, one series, one group "Group 1").
+''' import reads, and the import itself, on a fresh data copy (one base, one series, one group
+''' "Group 1").
 ''' </summary>
 Public Class ImportCsvTests
     Implements IDisposable
@@ -81,6 +83,25 @@ Public Class ImportCsvTests
         Assert.Equal(New Single() {0F, 80.0F, 0F}, CType(Field("impTransYuzde"), Single()))
         Assert.Equal("N-2", CType(Field("impRenkNo"), String())(2))
         Assert.Equal(6L, CType(Field("impKartelaID"), Long())(2))
+    End Sub
+
+    <Fact>
+    Public Sub ABaseWithoutSeriesIsRefusedAndTheChosenSeriesGetsTheFormulaAndItsNewComponents()
+        lang(20) = "blank"
+        lang(125) = "done"
+        InsertBase(2, "Zinc")
+        AddBasesToCombo(frm.cmbBase)
+        frm.cmbBase.SelectedIndex = 1
+        Assert.True(Read(Line("1;1;Group 1;N-1;B;2024-03-14", {"C1", "C2"}, {"Red", "Blue"}, ";", {"40", "60"}, "")))
+        frm.lblFileName.Text = csvFile
+        Assert.Equal(New String() {"blank"}, Answering("Yes", Sub() frm.cmdImport.PerformClick()).ToArray())
+        Assert.Equal(1L, LoadNewFormulaID())
+
+        frm.cmbBase.SelectedIndex = 0
+        frm.lblFileName.Text = csvFile
+        Assert.Equal("done", Answering("Yes", Sub() frm.cmdImport.PerformClick()).Last())
+        Assert.Equal(1L, IsFormulaSaved("N-1", 1, 1, 1, 0))
+        Assert.Equal(2L, IsComponentCodeSaved("C2", 0))
     End Sub
 
     <Fact>
