@@ -192,8 +192,8 @@ Public Class frmColorSeries
             cmError = False
             ' The new ID is kept in a local variable because it is needed again after the reload
             ' to focus the inserted row.
-            Dim AddBase As Integer = LoadNewColorSerieID()
-            InsertColorSerie(AddBase, Trim(txtBaseName.Text))
+            Dim newID As Integer = LoadNewColorSerieID()
+            InsertColorSerie(newID, Trim(txtBaseName.Text))
             If cmError Then
                 Me.Cursor = Cursors.Default
                 cevap = MsgBox(lang(25), MsgBoxStyle.Critical, "RennonoMatcher")
@@ -211,7 +211,7 @@ Public Class frmColorSeries
             lblCurID.Text = "0"
             txtBaseName.Text = ""
             cmdSave.Text = lang(13)
-            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns("BaseID"), AddBase)
+            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns("BaseID"), newID)
             Me.Cursor = Cursors.Default
         End If
     End Sub
@@ -279,9 +279,9 @@ Public Class frmColorSeries
 
         AddHandler composLink.CreateMarginalHeaderArea, AddressOf mdProcedures.composLink_CreateMarginalHeaderArea
 
-        Dim printab As New PrintableComponentLink()
-        printab.Component = grSeries
-        composLink.Links.Add(printab)
+        Dim printableLink As New PrintableComponentLink()
+        printableLink.Component = grSeries
+        composLink.Links.Add(printableLink)
 
         Dim header As New DevExpress.XtraPrinting.PageHeaderArea()
         ' The three header cells are left, centre and right, so the title appears in the centre

@@ -76,7 +76,7 @@ Public Class frmComponents
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
         If vvSeries.FocusedRowHandle < 0 Then Exit Sub
         Dim msg As String
-        Dim som
+        Dim cevap
         Cursor = Cursors.WaitCursor
         ' lblCurID "0" means new-record mode, and any larger value is the BaseID being edited.
         ' When editing, unsaved changes to code or name are confirmed before they are discarded.
@@ -88,8 +88,8 @@ Public Class frmComponents
                 ' name.
                 msg = ChangeString(msg, "&", lblOldCode.Text)
                 msg = ChangeString(msg, "@", lblOldName.Text)
-                som = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
-                If som = MsgBoxResult.No Then
+                cevap = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
+                If cevap = MsgBoxResult.No Then
                     Exit Sub
                 Else
                     Cursor = Cursors.WaitCursor
@@ -120,15 +120,15 @@ Public Class frmComponents
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
         Cursor = Cursors.WaitCursor
         Dim msg As String
-        Dim som
+        Dim cevap
         If CLng(lblCurID.Text) > 0 Then
             If Trim(txtBaseName.Text) <> Trim(lblOldName.Text) Or Trim(txtCode.Text) <> Trim(lblOldCode.Text) Then
                 Cursor = Cursors.Default
                 msg = lang(61)
                 msg = ChangeString(msg, "&", lblOldCode.Text)
                 msg = ChangeString(msg, "@", lblOldName.Text)
-                som = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
-                If som = MsgBoxResult.No Then
+                cevap = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
+                If cevap = MsgBoxResult.No Then
                     Exit Sub
                 Else
                     Cursor = Cursors.WaitCursor
@@ -149,7 +149,7 @@ Public Class frmComponents
     End Sub
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim msg As String
-        Dim som
+        Dim cevap
         '+++++ Kod boş olamaz
         If Len(Trim(txtCode.Text)) = 0 Then
             MsgBox(lang(20), MsgBoxStyle.Critical, "RennonoMatcher")
@@ -181,8 +181,8 @@ Public Class frmComponents
             ' loaded values.
             msg = ChangeString(msg, "€", Trim(txtCode.Text))
             msg = ChangeString(msg, "$", Trim(txtBaseName.Text))
-            som = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
-            If som = MsgBoxResult.No Then
+            cevap = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
+            If cevap = MsgBoxResult.No Then
                 Exit Sub
             End If
             Cursor = Cursors.WaitCursor
@@ -220,7 +220,7 @@ Public Class frmComponents
             ' +++++ Yeni kayıt
         Else
             Dim msg2 As String
-            Dim som2
+            Dim cevap2
             Dim newID As Integer
             Cursor = Cursors.WaitCursor
             '+++++ Aynı kod farklı kayıtla kayıtlı olamaz
@@ -233,8 +233,8 @@ Public Class frmComponents
             msg2 = lang(66)
             msg2 = ChangeString(msg2, "&", Trim(txtCode.Text))
             msg2 = ChangeString(msg2, "@", Trim(txtBaseName.Text))
-            som2 = MsgBox(msg2, vbYesNo + vbQuestion, "RennonoMatcher")
-            If som2 = MsgBoxResult.No Then
+            cevap2 = MsgBox(msg2, vbYesNo + vbQuestion, "RennonoMatcher")
+            If cevap2 = MsgBoxResult.No Then
                 Exit Sub
             End If
             Cursor = Cursors.WaitCursor
@@ -271,7 +271,7 @@ Public Class frmComponents
     End Sub
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim msg As String
-        Dim som
+        Dim cevap
         '+++++ Kayıt seçili mi ?
         If CLng(lblCurID.Text) = 0 Then
             MsgBox(lang(67), MsgBoxStyle.Information, "RennonoMatcher")
@@ -293,8 +293,8 @@ Public Class frmComponents
         msg = lang(69)
         msg = ChangeString(msg, "&", Trim(lblOldCode.Text))
         msg = ChangeString(msg, "@", Trim(lblOldName.Text))
-        som = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
-        If som = MsgBoxResult.No Then
+        cevap = MsgBox(msg, vbYesNo + vbQuestion, "RennonoMatcher")
+        If cevap = MsgBoxResult.No Then
             Exit Sub
         End If
         Cursor = Cursors.WaitCursor

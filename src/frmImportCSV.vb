@@ -1,7 +1,7 @@
 Public Class frmImportCSV
     Dim andColSeriCount As Long             'Gelen Color Series Sayisi için
     Dim andColSeriID(1) As Long             'Gelen Color Series ID
-    Dim andCOlSeriName(1) As String         'Gelen Color Series Isim için
+    Dim andColSeriName(1) As String         'Gelen Color Series Isim için
 
     Dim impID(1) As Long
     Dim impKartelaID(1) As Long
@@ -38,7 +38,7 @@ Public Class frmImportCSV
         colSaveDate.Caption = lang(82)
         colBaseName.Caption = lang(76)
 
-        LoadColorSeriesToArray(andColSeriCount, andColSeriID, andCOlSeriName)
+        LoadColorSeriesToArray(andColSeriCount, andColSeriID, andColSeriName)
         AddBasesToCombo(cmbBase)
         If cmbBase.Properties.Items.Count > 0 Then
             ' Setting the index raises cmbBase_SelectedIndexChanged, which fills the series combo
@@ -86,7 +86,7 @@ Public Class frmImportCSV
         ' Both combos must have a selection here, because the item lookup uses SelectedIndex
         ' directly.
         Dim andBaseID As Long = CType(cmbBase.Properties.Items(cmbBase.SelectedIndex).Value, Long)
-        Dim andColSeriID As Long = CType(cmbSerie.Properties.Items(cmbSerie.SelectedIndex).Value, Long)
+        Dim andSeriID As Long = CType(cmbSerie.Properties.Items(cmbSerie.SelectedIndex).Value, Long)
         Dim indFormID As Long
         Dim indSelected As Boolean
 
@@ -97,7 +97,7 @@ Public Class frmImportCSV
             If indSelected = True Then
                 ' The first pass only looks up existing recipes. A positive ID is written into
                 ' RecipeID so the second pass updates instead of inserting.
-                indFormID = IsFormulaSaved(Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, 0)
+                indFormID = IsFormulaSaved(Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andSeriID, 0)
                 If indFormID > 0 Then
                     dr.BeginEdit()
                     dr.Item(0) = indFormID
@@ -120,10 +120,10 @@ Public Class frmImportCSV
                     ' Old details are removed first so the third pass writes a fresh set instead
                     ' of adding to the existing one.
                     DeleteRecipeDetails(CType(dr.Item(0).ToString, Long))
-                    UpdateFormulaMain(CType(dr.Item(0).ToString, Long), Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, CType(dr.Item(4).ToString, Date))
+                    UpdateFormulaMain(CType(dr.Item(0).ToString, Long), Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andSeriID, CType(dr.Item(4).ToString, Date))
                 Else
                     indFormID = LoadNewFormulaID()
-                    InsertFormulaMain(indFormID, Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andColSeriID, CType(dr.Item(4).ToString, Date))
+                    InsertFormulaMain(indFormID, Trim(dr.Item(3).ToString), CType(dr.Item(7).ToString, Long), andBaseID, andSeriID, CType(dr.Item(4).ToString, Date))
                     dr.BeginEdit()
                     ' The new ID is stored back on the row because the third pass reads it to
                     ' attach the details.
@@ -274,7 +274,7 @@ Public Class frmImportCSV
 
                 indGroupID = 0
                 For indI = 1 To andColSeriCount
-                    If andCOlSeriName(indI) = impKartelaAdi(indCount) Then indGroupID = andColSeriID(indI)
+                    If andColSeriName(indI) = impKartelaAdi(indCount) Then indGroupID = andColSeriID(indI)
                 Next
                 dsFormulas.Rows.Add(0, impBazAdi(indCount), impKartelaAdi(indCount), impRenkNo(indCount), impDate(indCount), indCount, True, indGroupID)
             Next

@@ -35,7 +35,7 @@ Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim mData As String
-        Dim PoolMetric As Object
+        Dim dummyResult As Object
         Dim mHeight, mWidth As Integer
 
 
@@ -58,7 +58,7 @@ Public Class frmMain
 
         ' "YOK" and "ERR" are handled like the maximized marker, so a missing or unreadable value
         ' opens the window maximized.
-        mData = ReadRegistry(Microsoft.Win32.Registry.CurrentUser, "Software\Anadolu\Rennono", "MainW", PoolMetric)
+        mData = ReadRegistry(Microsoft.Win32.Registry.CurrentUser, "Software\Anadolu\Rennono", "MainW", dummyResult)
         If mData = "99999999" Then
             Me.WindowState = FormWindowState.Maximized
         ElseIf mData = "YOK" Or mData = "ERR" Then

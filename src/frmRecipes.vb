@@ -603,7 +603,7 @@ Public Class frmRecipes
         Cursor = Cursors.WaitCursor
 
         Dim datarw As DataRow
-        Dim compExtsts As Boolean
+        Dim blankAmountExists As Boolean
         Dim i As Integer
 
         Dim cmbbaseSelected As Long
@@ -621,7 +621,7 @@ Public Class frmRecipes
         Dim newmsgresult As Object
         Dim newSaveDate As Date
         Dim newmsgStr As String
-        Dim curformulaID As Long
+        Dim newDetID As Long
         Dim detError As Boolean
 
         ' Trim makes a number made only of spaces count as empty.
@@ -636,15 +636,15 @@ Public Class frmRecipes
         End If
 
         'check if there is not a blank value in the recipe grid
-        compExtsts = False
+        blankAmountExists = False
         For Each datarw In dsRecipe.Rows
             ' Zero and negative amounts are both rejected.
             If CSng(datarw(4).ToString) <= 0 Then
-                compExtsts = True
+                blankAmountExists = True
             End If
         Next
 
-        If compExtsts Then
+        If blankAmountExists Then
             Cursor = Cursors.Default
             MsgBox(lang(90), MsgBoxStyle.Information, "RennonoMatcher")
             Exit Sub
@@ -831,15 +831,15 @@ Public Class frmRecipes
             'save each of the recipe details for the new recipeID
             detError = False
             For Each datarw In dsRecipe.Rows
-                curformulaID = LoadNewFormulaDetID()
+                newDetID = LoadNewFormulaDetID()
                 cmError = False
-                InsertFormulaDetail(curformulaID, CLng(lblCurID.Text), CLng(datarw(1).ToString), ChangeComma(datarw(4).ToString))
+                InsertFormulaDetail(newDetID, CLng(lblCurID.Text), CLng(datarw(1).ToString), ChangeComma(datarw(4).ToString))
                 ' The write-back sets lblChanged to Y through dsRecipe_RowChanged, so the flag is
                 ' cleared only after the loop. A failed insert leaves RecDetID 0 and stops the save
                 ' after the loop; the formula is saved, so the next save inserts the row.
                 If Not cmError Then
                     datarw.BeginEdit()
-                    datarw(0) = curformulaID
+                    datarw(0) = newDetID
                     datarw.EndEdit()
                 End If
                 If cmError Then detError = True
@@ -1006,7 +1006,7 @@ Public Class frmRecipes
     Private Sub cmdDelRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelRow.Click
 
         Dim msgresult As Object
-        Dim rpcDetID As Long
+        Dim rcpDetID As Long
         Dim rcpRowId As Long
         Dim cursorIndex As Object
 
@@ -1028,12 +1028,12 @@ Public Class frmRecipes
 
         Cursor = Cursors.WaitCursor
 
-        rpcDetID = CLng(vvRecipe.GetRowCellValue(vvRecipe.FocusedRowHandle, "RecDetID"))
+        rcpDetID = CLng(vvRecipe.GetRowCellValue(vvRecipe.FocusedRowHandle, "RecDetID"))
         rcpRowId = CLng(vvRecipe.GetRowCellValue(vvRecipe.FocusedRowHandle, "RowID"))
 
         ' A row with RecDetID 0 was never saved, so there is nothing to delete in the database. It
         ' is only removed from the grid.
-        If rpcDetID > 0 Then
+        If rcpDetID > 0 Then
             rcpDeletedCount = rcpDeletedCount + 1
             ' Grows the array one slot at a time. Example: the initial array has indices 0 and 1,
             ' and the first deletion stores at 1. The second deletion makes the count 2, which
@@ -1042,7 +1042,7 @@ Public Class frmRecipes
             If rcpDeletedCount >= rcpDeletedDetID.GetLength(0) Then
                 ReDim Preserve rcpDeletedDetID(CInt(rcpDeletedCount))
             End If
-            rcpDeletedDetID(CInt(rcpDeletedCount)) = rpcDetID
+            rcpDeletedDetID(CInt(rcpDeletedCount)) = rcpDetID
         End If
 
         With dsRecipe.Rows

@@ -172,7 +172,7 @@ Public Class frmSeries
         End If
 
         If CLng(lblCurID.Text) > 0 Then
-            Dim areYouSure As Object, aStr As String, cRowHand As Integer
+            Dim areYouSure As Object, aStr As String, curID As Integer
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -223,8 +223,8 @@ Public Class frmSeries
 
             ' Reads the ID before lblCurID is reset, so the edited row can get focus again after
             ' the reload.
-            cRowHand = CLng(lblCurID.Text)
-            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns.Item("BaseID"), cRowHand)
+            curID = CLng(lblCurID.Text)
+            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns.Item("BaseID"), curID)
 
             lblCurID.Text = "0"
             txtBaseName.Text = ""
@@ -232,7 +232,7 @@ Public Class frmSeries
             cmdSave.Text = lang(13)
             Me.Cursor = Cursors.Default
         Else
-            Dim areYouSure As Object, aStr As String, lid As Integer
+            Dim areYouSure As Object, aStr As String, newID As Integer
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -254,8 +254,8 @@ Public Class frmSeries
 
             ' The new ID is fetched first, so the same value is stored and then used to focus the
             ' new row once the grid reloads.
-            lid = LoadNewSerieID()
-            InsertSerie(lid, Trim(txtBaseName.Text), cmbBase.Properties.Items.Item(cmbBase.SelectedIndex).Value)
+            newID = LoadNewSerieID()
+            InsertSerie(newID, Trim(txtBaseName.Text), cmbBase.Properties.Items.Item(cmbBase.SelectedIndex).Value)
 
             If cmError = True Then
                 Me.Cursor = Cursors.Default
@@ -278,7 +278,7 @@ Public Class frmSeries
             txtBaseName.Text = ""
 
             cmdSave.Text = lang(13)
-            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns.Item("BaseID"), lid)
+            vvSeries.FocusedRowHandle = vvSeries.LocateByValue(0, vvSeries.Columns.Item("BaseID"), newID)
 
             Me.Cursor = Cursors.Default
         End If

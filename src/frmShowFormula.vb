@@ -22,8 +22,8 @@ Partial Public Class frmShowFormula
         Dim DefUnit As Integer
 
         ' The digit counts come from settings, so 2 gives "{0:n2} %" and 12.5 shows as "12.50 %".
-        Dim Perce As String = "{0:n" & rcpPercentDigit & "} %"
-        Dim Dense As String = "{0:n" & rcpPrepDigit & "}"
+        Dim percentFormat As String = "{0:n" & rcpPercentDigit & "} %"
+        Dim amountFormat As String = "{0:n" & rcpPrepDigit & "}"
 
         ' set application language
         Me.Cursor = Cursors.WaitCursor
@@ -34,8 +34,8 @@ Partial Public Class frmShowFormula
         ' instead.
         Me.Label2.Text = lang(107)
 
-        colAmount.DisplayFormat.FormatString = Perce
-        colKgs.DisplayFormat.FormatString = Dense
+        colAmount.DisplayFormat.FormatString = percentFormat
+        colKgs.DisplayFormat.FormatString = amountFormat
 
         ' check default registry settings. if there is a value, use it
         Dim regResult As String, dummyResult As Object

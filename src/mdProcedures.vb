@@ -265,9 +265,9 @@ Module mdProcedures
         Dim ImageToPrint As Image
         Dim LogoImage As DevExpress.XtraPrinting.ImageBrick
 
-        Dim ascer As Single
-        Dim aWidth As Single
-        ascer = 36
+        Dim logoHeight As Single
+        Dim logoWidth As Single
+        logoHeight = 36
         Dim imgHeight As Integer
         Dim imgWidth As Integer
 
@@ -281,14 +281,14 @@ Module mdProcedures
 
         ' Width keeps the aspect ratio at a fixed height of 36. "/" divides as floating point, so
         ' a 250 by 100 pixel logo gets 2.5 × 36 = 90.
-        aWidth = imgWidth / imgHeight * ascer
+        logoWidth = imgWidth / imgHeight * logoHeight
 
         ' Specify image appearance settings.
         LogoImage = New DevExpress.XtraPrinting.ImageBrick(DevExpress.XtraPrinting.BorderSide.None, 0, Color.Transparent, Color.Transparent)
 
         ' The top offset is half of the top margin above the default minimum, less 40, scaled by
         ' 0.96. If the margin exceeds the minimum by 140, y = 0.96 × (100 / 2) = 48.
-        LogoImage.Rect = New RectangleF(3, 0.96 * ((e.Graph.PrintingSystem.PageMargins.Top - DevExpress.XtraPrinting.XtraPageSettingsBase.DefaultMinMargins.Top - 40) / 2), aWidth, 36)
+        LogoImage.Rect = New RectangleF(3, 0.96 * ((e.Graph.PrintingSystem.PageMargins.Top - DevExpress.XtraPrinting.XtraPageSettingsBase.DefaultMinMargins.Top - 40) / 2), logoWidth, 36)
         LogoImage.Image = Image.FromFile(strLogoFile)
         LogoImage.SizeMode = DevExpress.XtraPrinting.ImageSizeMode.StretchImage
         e.Graph.DrawBrick(LogoImage)
@@ -846,7 +846,7 @@ Module mdProcedures
         Dim Cn As New OleDbConnection
         Dim Cm As OleDbCommand
         Dim Dr As OleDbDataReader
-        Dim RecCount As Long = 0
+        Dim CodeID As Long = 0
 
         Cn.ConnectionString = connString
 
@@ -861,7 +861,7 @@ Module mdProcedures
 
         Try
             Do While Dr.Read
-                RecCount = Dr("PaintID")
+                CodeID = Dr("PaintID")
             Loop
         Catch Excep As System.Exception
             cmError = True
@@ -871,7 +871,7 @@ Module mdProcedures
             Cn.Close()
         End Try
 
-        IsComponentCodeSaved = RecCount
+        IsComponentCodeSaved = CodeID
 
     End Function
     Public Sub UpdateComponent(ByVal strID As Long, ByVal strCode As String, ByVal strName As String, ByVal strDensity As String)
@@ -1591,7 +1591,7 @@ Module mdProcedures
         Dim Cn As New OleDbConnection
         Dim Cm As OleDbCommand
         Dim Dr As OleDbDataReader
-        Dim BulunDu As Boolean = False
+        Dim Bulundu As Boolean = False
 
         Cn.ConnectionString = connString
 
@@ -1605,19 +1605,19 @@ Module mdProcedures
 
         Try
             Do While Dr.Read
-                BulunDu = True
+                Bulundu = True
                 strCode = Trim(Dr("PaintCode"))
                 strName = Trim(Dr("PaintName"))
             Loop
         Catch Excep As System.Exception
-            BulunDu = False
+            Bulundu = False
             MsgBox("[GetComponentInfo] " & Excep.Message, MsgBoxStyle.OkOnly, "RennonoMatcher")
         Finally
             Dr.Close()
             Cn.Close()
         End Try
 
-        GetComponentInfo = BulunDu
+        GetComponentInfo = Bulundu
 
     End Function
     ''' <summary>
@@ -1835,7 +1835,7 @@ Module mdProcedures
         Dim strChanged As String
         Dim x
         Dim dChar
-        Dim NewNoOK As Boolean
+        Dim SeparatorPlaced As Boolean
 
         ' In Visual Basic, Nothing compares equal to "", so a null argument is also treated as
         ' zero here.
@@ -1845,14 +1845,14 @@ Module mdProcedures
         ' decimal separator.
         dChar = Mid(FormatNumber(1, 2), 2, 1)
         strChanged = ""
-        NewNoOK = False
+        SeparatorPlaced = False
 
         For x = Len(strWillChange) To 1 Step -1
 
             If Mid(strWillChange, x, 1) = "," Or Mid(strWillChange, x, 1) = "." Then
-                If NewNoOK = False Then
+                If SeparatorPlaced = False Then
                     strChanged = dChar & strChanged
-                    NewNoOK = True
+                    SeparatorPlaced = True
                 Else
                     strChanged = strChanged
                 End If
@@ -2204,7 +2204,7 @@ Module mdProcedures
         Dim Cn As New OleDbConnection
         Dim Cm As OleDbCommand
         Dim Dr As OleDbDataReader
-        Dim ReturnValu As Boolean = False
+        Dim ReturnValue As Boolean = False
 
         Cn.ConnectionString = connStringLang
 
@@ -2224,18 +2224,18 @@ Module mdProcedures
 
         Try
             Do While Dr.Read
-                ReturnValu = True
+                ReturnValue = True
                 lang(Dr("StrID")) = Dr("LangStr")
             Loop
         Catch Excep As System.Exception
-            ReturnValu = False
+            ReturnValue = False
             MsgBox("[LoadLanguage] " & Excep.Message, MsgBoxStyle.OkOnly, "RennonoMatcher")
         Finally
             Dr.Close()
             Cn.Close()
         End Try
 
-        LoadLanguage = ReturnValu
+        LoadLanguage = ReturnValue
 
     End Function
     ''' <summary>
@@ -2247,7 +2247,7 @@ Module mdProcedures
         Dim Cn As New OleDbConnection
         Dim Cm As OleDbCommand
         Dim Dr As OleDbDataReader
-        Dim ReturnValu As Integer = 0
+        Dim ReturnValue As Integer = 0
 
         Cn.ConnectionString = connStringLang
 
@@ -2261,17 +2261,17 @@ Module mdProcedures
 
         Try
             Do While Dr.Read
-                ReturnValu = Dr("SelLanguageID")
+                ReturnValue = Dr("SelLanguageID")
             Loop
         Catch Excep As System.Exception
-            ReturnValu = 0
+            ReturnValue = 0
             MsgBox("[GetLanguage] " & Excep.Message, MsgBoxStyle.OkOnly, "RennonoMatcher")
         Finally
             Dr.Close()
             Cn.Close()
         End Try
 
-        GetLanguage = ReturnValu
+        GetLanguage = ReturnValue
 
     End Function
     ''' <summary>
@@ -2309,7 +2309,7 @@ Module mdProcedures
         Dim Cn As New OleDbConnection
         Dim Cm As OleDbCommand
         Dim Dr As OleDbDataReader
-        Dim ReturnValu As Long = 0
+        Dim ReturnValue As Long = 0
 
         Cn.ConnectionString = connStringLang
 
@@ -2324,20 +2324,20 @@ Module mdProcedures
         Try
             Do While Dr.Read
                 If Not (Dr("MaxID") Is System.DBNull.Value) Then
-                    ReturnValu = Dr("MaxID")
+                    ReturnValue = Dr("MaxID")
                 Else
-                    ReturnValu = 0
+                    ReturnValue = 0
                 End If
             Loop
         Catch Excep As System.Exception
-            ReturnValu = 0
+            ReturnValue = 0
             MsgBox("[GetLanguageMaxID] " & Excep.Message, MsgBoxStyle.OkOnly, "RennonoMatcher")
         Finally
             Dr.Close()
             Cn.Close()
         End Try
 
-        GetMaxLangStrID = ReturnValu
+        GetMaxLangStrID = ReturnValue
 
     End Function
     ''' <summary>
