@@ -272,10 +272,10 @@ Public Class frmColorSeries
         composLink.Margins.Right = 59
         composLink.Landscape = False
 
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).ShowInTaskbar = False
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).MinimizeBox = False
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).WindowState = FormWindowState.Maximized
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, DevExpress.XtraEditors.XtraForm).Text = Me.Text & lang(33) & " - " & lang(30)
+        composLink.PrintingSystem.PreviewRibbonFormEx.ShowInTaskbar = False
+        composLink.PrintingSystem.PreviewRibbonFormEx.MinimizeBox = False
+        composLink.PrintingSystem.PreviewRibbonFormEx.WindowState = FormWindowState.Maximized
+        composLink.PrintingSystem.PreviewRibbonFormEx.Text = Me.Text & lang(33) & " - " & lang(30)
 
         AddHandler composLink.CreateMarginalHeaderArea, AddressOf mdProcedures.composLink_CreateMarginalHeaderArea
 

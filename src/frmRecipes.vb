@@ -737,7 +737,7 @@ Public Class frmRecipes
 
             ' After the reload the formula is focused again by RecipeID. The column is Integer,
             ' hence CInt.
-            i = CInt(CLng(lblCurID.Text))
+            i = CInt(lblCurID.Text)
             vvFormulas.FocusedRowHandle = vvFormulas.LocateByValue(0, vvFormulas.Columns("RecipeID"), i)
 
             'Enable the formulas grid buttons
@@ -862,7 +862,7 @@ Public Class frmRecipes
 
             LoadRecipesToGrid(dsFormulas)
 
-            newformulaID = CInt(CLng(lblCurID.Text))
+            newformulaID = CInt(lblCurID.Text)
             vvFormulas.FocusedRowHandle = vvFormulas.LocateByValue(0, vvFormulas.Columns("RecipeID"), newformulaID)
 
             If dsFormulas.Rows.Count > 0 Then

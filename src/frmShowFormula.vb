@@ -211,13 +211,13 @@ Partial Public Class frmShowFormula
             ' 1.25 it is 20. A zero density gives Infinity or NaN, since Single division does not
             ' throw.
             If cmbUnit.SelectedIndex = 2 Then
-                cAmount = CSng((perPrep * perAmount) / 100.0!)
+                cAmount = (perPrep * perAmount) / 100.0!
                 cAmount = cAmount / cDensity
             Else
                 If cmbUnit.SelectedIndex = 0 Then
-                    cAmount = CSng((perPrep * perAmount) / 100.0!)
+                    cAmount = (perPrep * perAmount) / 100.0!
                 Else
-                    cAmount = CSng((perPrep * perAmount) / 100.0!)
+                    cAmount = (perPrep * perAmount) / 100.0!
                 End If
             End If
             dRows.Item(3) = cAmount
@@ -357,10 +357,10 @@ Partial Public Class frmShowFormula
 
         composLink.Landscape = False
 
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).ShowInTaskbar = False
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).MinimizeBox = False
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, Form).WindowState = FormWindowState.Maximized
-        CType(composLink.PrintingSystem.PreviewRibbonFormEx, DevExpress.XtraEditors.XtraForm).Text = Me.Text & lang(107) & " - " & lang(30)
+        composLink.PrintingSystem.PreviewRibbonFormEx.ShowInTaskbar = False
+        composLink.PrintingSystem.PreviewRibbonFormEx.MinimizeBox = False
+        composLink.PrintingSystem.PreviewRibbonFormEx.WindowState = FormWindowState.Maximized
+        composLink.PrintingSystem.PreviewRibbonFormEx.Text = Me.Text & lang(107) & " - " & lang(30)
 
         AddHandler composLink.CreateMarginalHeaderArea, AddressOf mdProcedures.composLink_CreateMarginalHeaderArea
 

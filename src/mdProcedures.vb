@@ -1284,15 +1284,11 @@ Module mdProcedures
 #Region "Registry"
     ''' <summary>
     ''' Stores one registry value and creates the subkey under ParentKey when it does not exist. Any
-    ''' exception is caught and nothing is reported to the caller, because dbUpdate is local and is
-    ''' not returned.
+    ''' exception is caught and nothing is reported to the caller.
     ''' </summary>
     Public Sub WriteRegistry(ByVal ParentKey As Microsoft.Win32.RegistryKey, ByVal SubKey As String, ByVal ValueName As String, ByVal Value As Object)
 
         Dim Key As Microsoft.Win32.RegistryKey
-        Dim dbUpdate As String
-
-        dbUpdate = "N"
 
         Try
             Key = ParentKey.OpenSubKey(SubKey, True)
@@ -1301,9 +1297,7 @@ Module mdProcedures
             End If
             Key.SetValue(ValueName, Value)
             Key.Close()
-            dbUpdate = "Y"
         Catch e As System.Exception
-            dbUpdate = "N"
         End Try
 
     End Sub
@@ -1315,27 +1309,22 @@ Module mdProcedures
     Public Function ReadRegistry(ByVal ParentKey As Microsoft.Win32.RegistryKey, ByVal SubKey As String, ByVal ValueName As String, ByRef Value As Object) As Object
 
         Dim Key As Microsoft.Win32.RegistryKey
-        Dim dbVal
-        dbVal = "XXX"
 
         Value = "XXX"
         Try
             Key = ParentKey.OpenSubKey(SubKey, True)
             If (Key Is Nothing) Then
-                dbVal = "YOK"
                 Value = "YOK"
             Else
                 Value = Key.GetValue(ValueName)
                 If (Value Is Nothing) Then Value = "YOK"
-                dbVal = Value
                 Key.Close()
             End If
         Catch e As System.Exception
-            dbVal = "ERR"
             Value = "ERR"
         End Try
 
-        ReadRegistry = dbVal
+        ReadRegistry = Value
     End Function
 #End Region
 
@@ -1423,21 +1412,21 @@ Module mdProcedures
         Dim lstRowSelected3 As Long
 
         If cmbGroup.Properties.Items.Count > 0 Then
-            ' Item values are IDs. The CStr result is converted back to Long on assignment, so
-            ' each value must be numeric text.
-            lstRowSelected = CStr(cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex).Value.ToString)
+            ' Item values are IDs. Their text is converted to Long on assignment, so each value
+            ' must be numeric text.
+            lstRowSelected = cmbGroup.Properties.Items.Item(cmbGroup.SelectedIndex).Value.ToString
         Else
             lstRowSelected = -1
         End If
 
         If cmbBase.Properties.Items.Count > 0 Then
-            lstRowSelected2 = CStr(cmbBase.Properties.Items.Item(cmbBase.SelectedIndex).Value.ToString)
+            lstRowSelected2 = cmbBase.Properties.Items.Item(cmbBase.SelectedIndex).Value.ToString
         Else
             lstRowSelected2 = -1
         End If
 
         If cmbSerie.Properties.Items.Count > 0 Then
-            lstRowSelected3 = CStr(cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex).Value.ToString)
+            lstRowSelected3 = cmbSerie.Properties.Items.Item(cmbSerie.SelectedIndex).Value.ToString
         Else
             lstRowSelected3 = -1
         End If
