@@ -372,7 +372,7 @@ Public Class frmSeries
         pageHeader.Content.AddRange(New String() {"", lang(39), ""})
         Dim pageFooter As New DevExpress.XtraPrinting.PageFooterArea
         ' The footer's three strings fill the left, center and right slots in that order.
-        pageFooter.Content.AddRange(New String() {DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(CType(248, DevExpress.XtraPrinting.Localization.PreviewStringId)) + DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(CType(249, DevExpress.XtraPrinting.Localization.PreviewStringId)) + " / " + String.Format("RennonoMatcher v.{0}.{1:0}.{2:0} by Lorrovan", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Revision), "Rennono", lang(31) + ":" + DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(CType(247, DevExpress.XtraPrinting.Localization.PreviewStringId))})
+        pageFooter.Content.AddRange(New String() {DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(DevExpress.XtraPrinting.Localization.PreviewStringId.PageInfo_PageDate) + DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(DevExpress.XtraPrinting.Localization.PreviewStringId.PageInfo_PageTime) + " / " + String.Format("RennonoMatcher v.{0}.{1:0}.{2:0} by Lorrovan", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Revision), "Rennono", lang(31) + ":" + DevExpress.XtraPrinting.Localization.PreviewLocalizer.GetString(DevExpress.XtraPrinting.Localization.PreviewStringId.PageInfo_PageNumberOfTotal)})
         composLink.PageHeaderFooter = New DevExpress.XtraPrinting.PageHeaderFooter(pageHeader, pageFooter)
 
         'Setting font for header and footer

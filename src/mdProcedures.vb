@@ -288,7 +288,7 @@ Module mdProcedures
 
         ' The top offset is half of the top margin above the default minimum, less 40, scaled by
         ' 0.96. If the margin exceeds the minimum by 140, y = 0.96 × (100 / 2) = 48.
-        LogoImage.Rect = New RectangleF(3, 0.96 * ((e.Graph.PrintingSystem.PageMargins.Top - DevExpress.XtraPrinting.XtraPageSettingsBase.DefaultMinMargins.Top - 40) / 2), logoWidth, 36)
+        LogoImage.Rect = New RectangleF(3, 0.96 * ((e.Graph.PrintingSystem.PageMargins.Top - DevExpress.XtraPrinting.XtraPageSettingsBase.DefaultMinMargins.Top - 40) / 2), logoWidth, logoHeight)
         LogoImage.Image = Image.FromFile(strLogoFile)
         LogoImage.SizeMode = DevExpress.XtraPrinting.ImageSizeMode.StretchImage
         e.Graph.DrawBrick(LogoImage)

@@ -54,7 +54,7 @@ Namespace DevExpress.XtraPrinting.Localization
     ''' name ([Sayfa #] 246, [Sayfa # / #] 247, [Baskı Tarihi] 248, [Baskı Saati] 249,
     ''' [Kullanıcı] 250); PageInfo_StartOf, PageInfo_PageExpression and
     ''' MarginalHeader_CompanyTitle fit no text and take the number of the footer place they
-    ''' fill (the date and time places, as frmSeries gives them by number).
+    ''' fill (the date and time places of the other footers).
     ''' </summary>
     Public Enum PreviewStringId
         PreviewForm_Caption = 6
