@@ -1,5 +1,5 @@
 ''' <summary>
-''' The bases job (frmBases) where DataRoutinesTests doesn't already hold it: a rename onto
+''' The bases screen (frmBases) where DataRoutinesTests doesn't already hold it: a rename onto
 ''' another base's name, the first ID after the last base is gone, and the screen's texts
 ''' following the language switch.
 ''' </summary>

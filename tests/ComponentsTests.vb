@@ -1,5 +1,5 @@
 ''' <summary>
-''' The components job (frmComponents) where DataRoutinesTests doesn't already hold it: the
+''' The components screen (frmComponents) where DataRoutinesTests doesn't already hold it: the
 ''' density rule of Save.
 ''' </summary>
 Public Class ComponentsTests

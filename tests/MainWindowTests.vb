@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs that run through the main window (frmMain) as the program joins them: a screen brought
+''' What runs through the main window (frmMain) as the program joins them: a screen brought
 ''' back with its button, and the window size saved at Exit for the next start.
 ''' </summary>
 Public Class MainWindowTests

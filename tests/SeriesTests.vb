@@ -1,5 +1,5 @@
 ''' <summary>
-''' The series job (frmSeries) where DataRoutinesTests doesn't already hold it: saving with no
+''' The series screen (frmSeries) where DataRoutinesTests doesn't already hold it: saving with no
 ''' base to belong to.
 ''' </summary>
 Public Class SeriesTests
